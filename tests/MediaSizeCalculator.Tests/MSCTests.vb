@@ -71,9 +71,13 @@ Public Class MSCTests
         Assert.True(Math.Abs(value - expected) <= Math.Max(0.0005, expected * 0.000000001), $"{branch}: {shown}, expected {expected}")
     End Sub
 
-    Private Shared Function Notations() As IEnumerable(Of String)
-        Return {"'kilo' is 1024", "'kilo' is 1000"}
-    End Function
+    ''' <summary>Chooses each notation in turn and runs check with it and the size of its kilo.</summary>
+    Private Sub UnderEachNotation(check As Action(Of String, Double))
+        For Each notation As String In Main.NotationTCB.Items
+            Main.NotationTCB.Text = notation
+            check(notation, CDbl(notation.Substring(notation.Length - 4)))
+        Next
+    End Sub
 
     <Fact>
     Public Sub StartShowsTheSizeConverterWithDefaultsAndNoPrompt()
@@ -117,15 +121,14 @@ Public Class MSCTests
     <Fact>
     Public Sub SizeConverterGivesEveryUnitPairUnderBothNotations()
         Main.FileSizeCTB.Text = "8388608000"
-        For Each notation In Notations()
-            Main.NotationTCB.Text = notation
-            Dim kilo As Double = notation.Substring(notation.Length - 4)
-            For Each pair As String In Main.ComboBox1.Items
-                Main.ComboBox1.Text = pair
-                Dim units As String() = pair.Split({" > "}, StringSplitOptions.None)
-                AssertShown(8388608000 * Bits(units(0), kilo) / Bits(units(1), kilo), Main.FSCResultTB.Text, notation & " " & pair)
-            Next
-        Next
+        UnderEachNotation(
+            Sub(notation, kilo)
+                For Each pair As String In Main.ComboBox1.Items
+                    Main.ComboBox1.Text = pair
+                    Dim units As String() = pair.Split({" > "}, StringSplitOptions.None)
+                    AssertShown(8388608000 * Bits(units(0), kilo) / Bits(units(1), kilo), Main.FSCResultTB.Text, notation & " " & pair)
+                Next
+            End Sub)
         Assert.Empty(Seen)
     End Sub
 
@@ -147,17 +150,16 @@ Public Class MSCTests
         Main.ComboBox2.Text = "Duration to Media Size Calculator"
         Main.DurationTB.Text = "00:10:00"
         Main.DataRateTB.Text = "1048576"
-        For Each notation In Notations()
-            Main.NotationTCB.Text = notation
-            Dim kilo As Double = notation.Substring(notation.Length - 4)
-            For Each rate As String In Main.DataRateCB.Items
-                Main.DataRateCB.Text = rate
-                For Each unit As String In Main.UnitCB.Items
-                    Main.UnitCB.Text = unit
-                    AssertShown(600 * 1048576 * Bits(rate, kilo) / Bits(unit, kilo), Main.FSCResultsTB.Text, $"{notation} {rate} > {unit}")
+        UnderEachNotation(
+            Sub(notation, kilo)
+                For Each rate As String In Main.DataRateCB.Items
+                    Main.DataRateCB.Text = rate
+                    For Each unit As String In Main.UnitCB.Items
+                        Main.UnitCB.Text = unit
+                        AssertShown(600 * 1048576 * Bits(rate, kilo) / Bits(unit, kilo), Main.FSCResultsTB.Text, $"{notation} {rate} > {unit}")
+                    Next
                 Next
-            Next
-        Next
+            End Sub)
         Assert.Empty(Seen)
     End Sub
 
@@ -179,18 +181,17 @@ Public Class MSCTests
         Main.ComboBox2.Text = "Media Size to Duration Calculator"
         Main.FilesizeTB.Text = "700"
         Main.TextBox2.Text = "128"
-        For Each notation In Notations()
-            Main.NotationTCB.Text = notation
-            Dim kilo As Double = notation.Substring(notation.Length - 4)
-            For Each rate As String In Main.DataRateCB2.Items
-                Main.DataRateCB2.Text = rate
-                ' Whole seconds: the part of a second is dropped.
-                Dim expected As Long = Math.Floor(700 * Bits("MBytes", kilo) / Bits(rate, kilo) / 128)
-                Dim parts As Long() = Main.TextBox3.Text.Split(":"c).Select(Function(part) CLng(part)).ToArray()
-                Assert.True(parts(1) < 60 And parts(2) < 60, Main.TextBox3.Text)
-                Assert.Equal(expected, parts(0) * 3600 + parts(1) * 60 + parts(2))
-            Next
-        Next
+        UnderEachNotation(
+            Sub(notation, kilo)
+                For Each rate As String In Main.DataRateCB2.Items
+                    Main.DataRateCB2.Text = rate
+                    ' Whole seconds: the part of a second is dropped.
+                    Dim expected As Long = Math.Floor(700 * Bits("MBytes", kilo) / Bits(rate, kilo) / 128)
+                    Dim parts As Long() = Main.TextBox3.Text.Split(":"c).Select(Function(part) CLng(part)).ToArray()
+                    Assert.True(parts(1) < 60 And parts(2) < 60, Main.TextBox3.Text)
+                    Assert.Equal(expected, parts(0) * 3600 + parts(1) * 60 + parts(2))
+                Next
+            End Sub)
         Assert.Empty(Seen)
     End Sub
 
@@ -215,14 +216,13 @@ Public Class MSCTests
         Main.ComboBox2.Text = "Data Rate Calculator"
         Main.FS2DRTextBox.Text = "700"
         Main.Duration2DRMTB.Text = "01:33:20"
-        For Each notation In Notations()
-            Main.NotationTCB.Text = notation
-            Dim kilo As Double = notation.Substring(notation.Length - 4)
-            For Each rate As String In Main.D2DRCB.Items
-                Main.D2DRCB.Text = rate
-                AssertShown(700 / 5600 * Bits("MBytes", kilo) / Bits(rate, kilo), Main.DRTB.Text, notation & " " & rate)
-            Next
-        Next
+        UnderEachNotation(
+            Sub(notation, kilo)
+                For Each rate As String In Main.D2DRCB.Items
+                    Main.D2DRCB.Text = rate
+                    AssertShown(700 / 5600 * Bits("MBytes", kilo) / Bits(rate, kilo), Main.DRTB.Text, notation & " " & rate)
+                Next
+            End Sub)
         Assert.Empty(Seen)
     End Sub
 
