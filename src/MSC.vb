@@ -279,7 +279,7 @@ Public Class MSC
                     If DataRateTB.Text <> "" Then
                         Dim DataRateTBValue As String = DataRateTB.Text
                         ' Only the first character of the rate is tested. A bad tail fails in the
-                        ' multiplication further down and is dropped by the empty Catch.
+                        ' multiplication further down and the Catch shows the error.
                         If Not Char.IsNumber(DataRateTBValue) Then
                             MsgBox("The Data Rate field only accepts numbers")
                             Exit Sub
@@ -529,13 +529,13 @@ Public Class MSC
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
     ''' Works out a playing time from a size in MBytes (FilesizeTB) and a data rate (TextBox2). The
-    ''' result is written to TextBox3 as HH:MM:SS. Any exception is dropped by the empty Catch,
-    ''' leaving the previous duration on screen.
+    ''' result is written to TextBox3 as HH:MM:SS. Any exception is shown by the Catch, leaving
+    ''' the previous duration on screen.
     ''' </summary>
     Private Sub MSDCalculation()
 
@@ -565,14 +565,12 @@ Public Class MSC
                         If DataRateCB2.Text = "Bytes/sec" Then
                             ' 1048576 Bytes per MByte.
                             Dim CalcBps As String = FilesizeTB.Text * 1048576
-                            ' Assigning to Integer rounds a fractional rate to a whole number. A
-                            ' rate that rounds to 0 makes the integer division throw, and the
-                            ' Catch drops that exception.
-                            Dim CalcDRate As Integer = TextBox2.Text
-                            ' The \ operator discards the fractional part of a second. For
-                            ' example, 700 MBytes at 128 kBytes/sec is 716800 \ 128 = 5600
-                            ' seconds.
-                            Dim Results1 As Integer = (CalcBps \ CalcDRate)
+                            ' A fractional rate is kept as it is. A rate of 0 makes the division
+                            ' infinite, and the Catch shows the error of storing that as Integer.
+                            Dim CalcDRate As Double = TextBox2.Text
+                            ' Fix discards the fractional part of a second. For example, 700
+                            ' MBytes at 128 kBytes/sec is 716800 / 128 = 5600 seconds.
+                            Dim Results1 As Integer = Fix(CalcBps / CalcDRate)
 
                             Dim SumSeconds As Integer = Results1
                             ' 5600 seconds splits into 1 hour, 2000 \ 60 = 33 minutes and 2000 Mod
@@ -587,8 +585,8 @@ Public Class MSC
                         ElseIf DataRateCB2.Text = "kBytes/sec" Then
                             ' 1024 kBytes per MByte.
                             Dim CalcKbps As String = FilesizeTB.Text * 1024
-                            Dim CalcDRate As Integer = TextBox2.Text
-                            Dim Results2 As Integer = (CalcKbps \ CalcDRate)
+                            Dim CalcDRate As Double = TextBox2.Text
+                            Dim Results2 As Integer = Fix(CalcKbps / CalcDRate)
 
                             Dim SumSeconds As Integer = Results2
                             Dim Hours As Integer = SumSeconds \ 3600
@@ -599,8 +597,8 @@ Public Class MSC
                         ElseIf DataRateCB2.Text = "MBytes/sec" Then
                             ' The size is already in MBytes, so it divides by the rate directly.
                             Dim CalcMBps As String = FilesizeTB.Text
-                            Dim CalcDRate As Integer = TextBox2.Text
-                            Dim Results3 As Integer = (CalcMBps \ CalcDRate)
+                            Dim CalcDRate As Double = TextBox2.Text
+                            Dim Results3 As Integer = Fix(CalcMBps / CalcDRate)
 
                             Dim SumSeconds As Integer = Results3
                             Dim Hours As Integer = SumSeconds \ 3600
@@ -611,8 +609,8 @@ Public Class MSC
                         ElseIf DataRateCB2.Text = "bits/sec" Then
                             ' 1048576 * 8 = 8388608 bits per MByte.
                             Dim CalcMBitsps As String = FilesizeTB.Text * 8388608
-                            Dim CalcDRate As Integer = TextBox2.Text
-                            Dim Results4 As Integer = (CalcMBitsps \ CalcDRate)
+                            Dim CalcDRate As Double = TextBox2.Text
+                            Dim Results4 As Integer = Fix(CalcMBitsps / CalcDRate)
 
                             Dim SumSeconds As Integer = Results4
                             Dim Hours As Integer = SumSeconds \ 3600
@@ -624,8 +622,8 @@ Public Class MSC
                         ElseIf DataRateCB2.Text = "kbits/sec" Then
                             ' 1024 * 8 = 8192 kbits per MByte.
                             Dim CalcMBitsps As String = FilesizeTB.Text * 8192
-                            Dim CalcDRate As Integer = TextBox2.Text
-                            Dim Results5 As Integer = (CalcMBitsps \ CalcDRate)
+                            Dim CalcDRate As Double = TextBox2.Text
+                            Dim Results5 As Integer = Fix(CalcMBitsps / CalcDRate)
 
                             Dim SumSeconds As Integer = Results5
                             Dim Hours As Integer = SumSeconds \ 3600
@@ -638,8 +636,8 @@ Public Class MSC
                             ' An MByte is 8 Mbits under either notation, so this factor is the
                             ' same in both branches.
                             Dim CalcMBitsps As String = FilesizeTB.Text * 8
-                            Dim CalcDRate As Integer = TextBox2.Text
-                            Dim Results6 As Integer = (CalcMBitsps \ CalcDRate)
+                            Dim CalcDRate As Double = TextBox2.Text
+                            Dim Results6 As Integer = Fix(CalcMBitsps / CalcDRate)
 
                             Dim SumSeconds As Integer = Results6
                             Dim Hours As Integer = SumSeconds \ 3600
@@ -671,8 +669,8 @@ Public Class MSC
                         If DataRateCB2.Text = "Bytes/sec" Then
                             ' 1000000 Bytes per MByte.
                             Dim CalcBps As String = FilesizeTB.Text * 1000000
-                            Dim CalcDRate As Integer = TextBox2.Text
-                            Dim Results1 As Integer = (CalcBps \ CalcDRate)
+                            Dim CalcDRate As Double = TextBox2.Text
+                            Dim Results1 As Integer = Fix(CalcBps / CalcDRate)
 
                             Dim SumSeconds As Integer = Results1
                             Dim Hours As Integer = SumSeconds \ 3600
@@ -682,8 +680,8 @@ Public Class MSC
 
                         ElseIf DataRateCB2.Text = "kBytes/sec" Then
                             Dim CalcKbps As String = FilesizeTB.Text * 1000
-                            Dim CalcDRate As Integer = TextBox2.Text
-                            Dim Results2 As Integer = (CalcKbps \ CalcDRate)
+                            Dim CalcDRate As Double = TextBox2.Text
+                            Dim Results2 As Integer = Fix(CalcKbps / CalcDRate)
 
                             Dim SumSeconds As Integer = Results2
                             Dim Hours As Integer = SumSeconds \ 3600
@@ -693,8 +691,8 @@ Public Class MSC
 
                         ElseIf DataRateCB2.Text = "MBytes/sec" Then
                             Dim CalcMBps As String = FilesizeTB.Text
-                            Dim CalcDRate As Integer = TextBox2.Text
-                            Dim Results3 As Integer = (CalcMBps \ CalcDRate)
+                            Dim CalcDRate As Double = TextBox2.Text
+                            Dim Results3 As Integer = Fix(CalcMBps / CalcDRate)
 
                             Dim SumSeconds As Integer = Results3
                             Dim Hours As Integer = SumSeconds \ 3600
@@ -705,8 +703,8 @@ Public Class MSC
                         ElseIf DataRateCB2.Text = "bits/sec" Then
                             ' 1000000 * 8 = 8000000 bits per MByte.
                             Dim CalcMBitsps As String = FilesizeTB.Text * 8000000
-                            Dim CalcDRate As Integer = TextBox2.Text
-                            Dim Results4 As Integer = (CalcMBitsps \ CalcDRate)
+                            Dim CalcDRate As Double = TextBox2.Text
+                            Dim Results4 As Integer = Fix(CalcMBitsps / CalcDRate)
 
                             Dim SumSeconds As Integer = Results4
                             Dim Hours As Integer = SumSeconds \ 3600
@@ -717,8 +715,8 @@ Public Class MSC
                             'kbits/sec
                         ElseIf DataRateCB2.Text = "kbits/sec" Then
                             Dim CalcMBitsps As String = FilesizeTB.Text * 8000
-                            Dim CalcDRate As Integer = TextBox2.Text
-                            Dim Results5 As Integer = (CalcMBitsps \ CalcDRate)
+                            Dim CalcDRate As Double = TextBox2.Text
+                            Dim Results5 As Integer = Fix(CalcMBitsps / CalcDRate)
 
                             Dim SumSeconds As Integer = Results5
                             Dim Hours As Integer = SumSeconds \ 3600
@@ -729,8 +727,8 @@ Public Class MSC
                             'Mbits/sec
                         ElseIf DataRateCB2.Text = "Mbits/sec" Then
                             Dim CalcMBitsps As String = FilesizeTB.Text * 8
-                            Dim CalcDRate As Integer = TextBox2.Text
-                            Dim Results6 As Integer = (CalcMBitsps \ CalcDRate)
+                            Dim CalcDRate As Double = TextBox2.Text
+                            Dim Results6 As Integer = Fix(CalcMBitsps / CalcDRate)
 
                             Dim SumSeconds As Integer = Results6
                             Dim Hours As Integer = SumSeconds \ 3600
@@ -743,7 +741,7 @@ Public Class MSC
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>

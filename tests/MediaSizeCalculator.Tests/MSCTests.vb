@@ -173,6 +173,11 @@ Public Class MSCTests
         Main.TextBox3.Text = ""
         PressEnter(Main.FilesizeTB)
         Assert.Equal("01:33:20", Main.TextBox3.Text)
+        ' A rate with a fraction counts in full: 3 MBytes at 1.5 Mbits/sec take 16 seconds.
+        Main.FilesizeTB.Text = "3"
+        Main.TextBox2.Text = "1.5"
+        Main.DataRateCB2.Text = "Mbits/sec"
+        Assert.Equal("00:00:16", Main.TextBox3.Text)
         Assert.Empty(Seen)
     End Sub
 
@@ -299,6 +304,10 @@ Public Class MSCTests
         AssertPrompt(AddressOf Main.MSDCButton.PerformClick, Main.TextBox3)
         Main.TextBox2.Text = "128"
         Main.FilesizeTB.Text = "a"
+        AssertPrompt(AddressOf Main.MSDCButton.PerformClick, Main.TextBox3)
+        ' A zero rate brings up the error message of the failed division.
+        Main.FilesizeTB.Text = "700"
+        Main.TextBox2.Text = "0"
         AssertPrompt(AddressOf Main.MSDCButton.PerformClick, Main.TextBox3)
         Assert.Equal("01:33:20", Main.TextBox3.Text)
 
