@@ -21,11 +21,10 @@ Public Class MSC
                     MsgBox("Please Enter Media Size")
                 Else
                     If FileSizeCTB.Text <> "" Then
-                        Dim FileSizeCTBChar As String = FileSizeCTB.Text
-                        ' The string is narrowed to its first character here, so only that
+                        ' Char.IsNumber narrows the text to its first character, so only that
                         ' character has to be a digit. Text such as "1a" passes and then fails in
                         ' the multiplication, and the Catch shows that error.
-                        If Not Char.IsNumber(FileSizeCTBChar) Then
+                        If Not Char.IsNumber(FileSizeCTB.Text) Then
                             MsgBox("This field only accepts numbers")
                             Exit Sub
                         End If
@@ -152,8 +151,7 @@ Public Class MSC
                     MsgBox("Please Enter Media Size")
                 Else
                     If FileSizeCTB.Text <> "" Then
-                        Dim FileSizeCTBString As String = FileSizeCTB.Text
-                        If Not Char.IsNumber(FileSizeCTBString) Then
+                        If Not Char.IsNumber(FileSizeCTB.Text) Then
                             MsgBox("This field only accepts numbers")
                             Exit Sub
                         End If
@@ -277,10 +275,9 @@ Public Class MSC
                     MsgBox("Please enter Duration and/or Data Rate.")
                 Else
                     If DataRateTB.Text <> "" Then
-                        Dim DataRateTBValue As String = DataRateTB.Text
                         ' Only the first character of the rate is tested. A bad tail fails in the
                         ' multiplication further down and the Catch shows the error.
-                        If Not Char.IsNumber(DataRateTBValue) Then
+                        If Not Char.IsNumber(DataRateTB.Text) Then
                             MsgBox("The Data Rate field only accepts numbers")
                             Exit Sub
                         End If
@@ -413,8 +410,7 @@ Public Class MSC
                     MsgBox("Please enter Duration and/or Data Rate.")
                 Else
                     If DataRateTB.Text <> "" Then
-                        Dim DataRateTBValue As String = DataRateTB.Text
-                        If Not Char.IsNumber(DataRateTBValue) Then
+                        If Not Char.IsNumber(DataRateTB.Text) Then
                             MsgBox("The Data Rate field only accepts numbers")
                             Exit Sub
                         End If
@@ -546,16 +542,13 @@ Public Class MSC
                     MsgBox("Please enter Media Size and/or Duration")
                 Else
                     If FilesizeTB.Text <> "" Or TextBox2.Text <> "" Then
-                        Dim FilesizeTBChar As String = FilesizeTB.Text
-                        Dim TextBox2Char As String = TextBox2.Text
-
                         ' Only the first character of each field is tested. Later characters are
                         ' left to the conversions below.
-                        If Not Char.IsNumber(FilesizeTBChar) Then
+                        If Not Char.IsNumber(FilesizeTB.Text) Then
                             MsgBox("The Media Size field only accepts numbers")
                             Exit Sub
                         End If
-                        If Not Char.IsNumber(TextBox2Char) Then
+                        If Not Char.IsNumber(TextBox2.Text) Then
                             MsgBox("The Data Rate field only accepts numbers")
                             Exit Sub
                         End If
@@ -654,14 +647,11 @@ Public Class MSC
                     MsgBox("Please enter Media Size and/or Duration")
                 Else
                     If FilesizeTB.Text <> "" Or TextBox2.Text <> "" Then
-                        Dim FilesizeTBString As String = FilesizeTB.Text
-                        Dim TextBox2Char As String = TextBox2.Text
-
-                        If Not Char.IsNumber(FilesizeTBString) Then
+                        If Not Char.IsNumber(FilesizeTB.Text) Then
                             MsgBox("The Media Size field only accepts numbers")
                             Exit Sub
                         End If
-                        If Not Char.IsNumber(TextBox2Char) Then
+                        If Not Char.IsNumber(TextBox2.Text) Then
                             MsgBox("The Data Rate field only accepts numbers")
                             Exit Sub
                         End If
@@ -760,10 +750,8 @@ Public Class MSC
                     MsgBox("Please enter Media Size and/or Duration")
 
                 ElseIf FS2DRTextBox.Text <> "" Then
-                    Dim FS2DRTextBoxChar As String = FS2DRTextBox.Text
-
                     ' Only the first character of the size is tested.
-                    If Not Char.IsNumber(FS2DRTextBoxChar) Then
+                    If Not Char.IsNumber(FS2DRTextBox.Text) Then
                         MsgBox("This field only accepts numbers")
                         Exit Sub
                     End If
@@ -821,9 +809,7 @@ Public Class MSC
                     MsgBox("Please enter Media Size and/or Duration")
 
                 ElseIf FS2DRTextBox.Text <> "" Then
-                    Dim FS2DRTextBoxString As String = FS2DRTextBox.Text
-
-                    If Not Char.IsNumber(FS2DRTextBoxString) Then
+                    If Not Char.IsNumber(FS2DRTextBox.Text) Then
                         MsgBox("This field only accepts numbers")
                         Exit Sub
                     End If
