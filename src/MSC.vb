@@ -563,9 +563,8 @@ Public Class MSC
                             Dim CalcDRate As Double = TextBox2.Text
                             ' Fix discards the fractional part of a second. For example, 700
                             ' MBytes at 128 kBytes/sec is 716800 / 128 = 5600 seconds.
-                            Dim Results1 As Integer = Fix(CalcBps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcBps / CalcDRate)
 
-                            Dim SumSeconds As Integer = Results1
                             ' 5600 seconds splits into 1 hour, 2000 \ 60 = 33 minutes and 2000 Mod
                             ' 60 = 20 seconds, shown as 01:33:20.
                             Dim Hours As Integer = SumSeconds \ 3600
@@ -579,9 +578,8 @@ Public Class MSC
                             ' 1024 kBytes per MByte.
                             Dim CalcKbps As String = FilesizeTB.Text * 1024
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim Results2 As Integer = Fix(CalcKbps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcKbps / CalcDRate)
 
-                            Dim SumSeconds As Integer = Results2
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
                             Dim Seconds As Integer = ((SumSeconds Mod 3600) Mod 60)
@@ -591,9 +589,8 @@ Public Class MSC
                             ' The size is already in MBytes, so it divides by the rate directly.
                             Dim CalcMBps As String = FilesizeTB.Text
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim Results3 As Integer = Fix(CalcMBps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcMBps / CalcDRate)
 
-                            Dim SumSeconds As Integer = Results3
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
                             Dim Seconds As Integer = ((SumSeconds Mod 3600) Mod 60)
@@ -603,9 +600,8 @@ Public Class MSC
                             ' 1048576 * 8 = 8388608 bits per MByte.
                             Dim CalcMBitsps As String = FilesizeTB.Text * 8388608
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim Results4 As Integer = Fix(CalcMBitsps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcMBitsps / CalcDRate)
 
-                            Dim SumSeconds As Integer = Results4
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
                             Dim Seconds As Integer = ((SumSeconds Mod 3600) Mod 60)
@@ -616,9 +612,8 @@ Public Class MSC
                             ' 1024 * 8 = 8192 kbits per MByte.
                             Dim CalcMBitsps As String = FilesizeTB.Text * 8192
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim Results5 As Integer = Fix(CalcMBitsps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcMBitsps / CalcDRate)
 
-                            Dim SumSeconds As Integer = Results5
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
                             Dim Seconds As Integer = ((SumSeconds Mod 3600) Mod 60)
@@ -630,9 +625,8 @@ Public Class MSC
                             ' same in both branches.
                             Dim CalcMBitsps As String = FilesizeTB.Text * 8
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim Results6 As Integer = Fix(CalcMBitsps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcMBitsps / CalcDRate)
 
-                            Dim SumSeconds As Integer = Results6
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
                             Dim Seconds As Integer = ((SumSeconds Mod 3600) Mod 60)
@@ -660,9 +654,8 @@ Public Class MSC
                             ' 1000000 Bytes per MByte.
                             Dim CalcBps As String = FilesizeTB.Text * 1000000
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim Results1 As Integer = Fix(CalcBps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcBps / CalcDRate)
 
-                            Dim SumSeconds As Integer = Results1
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
                             Dim Seconds As Integer = ((SumSeconds Mod 3600) Mod 60)
@@ -671,9 +664,8 @@ Public Class MSC
                         ElseIf DataRateCB2.Text = "kBytes/sec" Then
                             Dim CalcKbps As String = FilesizeTB.Text * 1000
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim Results2 As Integer = Fix(CalcKbps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcKbps / CalcDRate)
 
-                            Dim SumSeconds As Integer = Results2
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
                             Dim Seconds As Integer = ((SumSeconds Mod 3600) Mod 60)
@@ -682,9 +674,8 @@ Public Class MSC
                         ElseIf DataRateCB2.Text = "MBytes/sec" Then
                             Dim CalcMBps As String = FilesizeTB.Text
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim Results3 As Integer = Fix(CalcMBps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcMBps / CalcDRate)
 
-                            Dim SumSeconds As Integer = Results3
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
                             Dim Seconds As Integer = ((SumSeconds Mod 3600) Mod 60)
@@ -694,9 +685,8 @@ Public Class MSC
                             ' 1000000 * 8 = 8000000 bits per MByte.
                             Dim CalcMBitsps As String = FilesizeTB.Text * 8000000
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim Results4 As Integer = Fix(CalcMBitsps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcMBitsps / CalcDRate)
 
-                            Dim SumSeconds As Integer = Results4
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
                             Dim Seconds As Integer = ((SumSeconds Mod 3600) Mod 60)
@@ -706,9 +696,8 @@ Public Class MSC
                         ElseIf DataRateCB2.Text = "kbits/sec" Then
                             Dim CalcMBitsps As String = FilesizeTB.Text * 8000
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim Results5 As Integer = Fix(CalcMBitsps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcMBitsps / CalcDRate)
 
-                            Dim SumSeconds As Integer = Results5
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
                             Dim Seconds As Integer = ((SumSeconds Mod 3600) Mod 60)
@@ -718,9 +707,8 @@ Public Class MSC
                         ElseIf DataRateCB2.Text = "Mbits/sec" Then
                             Dim CalcMBitsps As String = FilesizeTB.Text * 8
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim Results6 As Integer = Fix(CalcMBitsps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcMBitsps / CalcDRate)
 
-                            Dim SumSeconds As Integer = Results6
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
                             Dim Seconds As Integer = ((SumSeconds Mod 3600) Mod 60)
