@@ -576,9 +576,9 @@ Public Class MSC
 
                         ElseIf DataRateCB2.Text = "kBytes/sec" Then
                             ' 1024 kBytes per MByte.
-                            Dim CalcKbps As String = FilesizeTB.Text * 1024
+                            Dim CalcKBps As String = FilesizeTB.Text * 1024
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim SumSeconds As Integer = Fix(CalcKbps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcKBps / CalcDRate)
 
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
@@ -598,9 +598,9 @@ Public Class MSC
                             'bits/sec
                         ElseIf DataRateCB2.Text = "bits/sec" Then
                             ' 1048576 * 8 = 8388608 bits per MByte.
-                            Dim CalcMBitsps As String = FilesizeTB.Text * 8388608
+                            Dim CalcBitsps As String = FilesizeTB.Text * 8388608
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim SumSeconds As Integer = Fix(CalcMBitsps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcBitsps / CalcDRate)
 
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
@@ -610,9 +610,9 @@ Public Class MSC
                             'kbits/sec
                         ElseIf DataRateCB2.Text = "kbits/sec" Then
                             ' 1024 * 8 = 8192 kbits per MByte.
-                            Dim CalcMBitsps As String = FilesizeTB.Text * 8192
+                            Dim CalcKbitsps As String = FilesizeTB.Text * 8192
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim SumSeconds As Integer = Fix(CalcMBitsps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcKbitsps / CalcDRate)
 
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
@@ -662,9 +662,9 @@ Public Class MSC
                             TextBox3.Text = Hours.ToString("00") & ":" & Minutes.ToString("00") & ":" & Seconds.ToString("00")
 
                         ElseIf DataRateCB2.Text = "kBytes/sec" Then
-                            Dim CalcKbps As String = FilesizeTB.Text * 1000
+                            Dim CalcKBps As String = FilesizeTB.Text * 1000
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim SumSeconds As Integer = Fix(CalcKbps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcKBps / CalcDRate)
 
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
@@ -683,9 +683,9 @@ Public Class MSC
                             'bits/sec
                         ElseIf DataRateCB2.Text = "bits/sec" Then
                             ' 1000000 * 8 = 8000000 bits per MByte.
-                            Dim CalcMBitsps As String = FilesizeTB.Text * 8000000
+                            Dim CalcBitsps As String = FilesizeTB.Text * 8000000
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim SumSeconds As Integer = Fix(CalcMBitsps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcBitsps / CalcDRate)
 
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
@@ -694,9 +694,9 @@ Public Class MSC
 
                             'kbits/sec
                         ElseIf DataRateCB2.Text = "kbits/sec" Then
-                            Dim CalcMBitsps As String = FilesizeTB.Text * 8000
+                            Dim CalcKbitsps As String = FilesizeTB.Text * 8000
                             Dim CalcDRate As Double = TextBox2.Text
-                            Dim SumSeconds As Integer = Fix(CalcMBitsps / CalcDRate)
+                            Dim SumSeconds As Integer = Fix(CalcKbitsps / CalcDRate)
 
                             Dim Hours As Integer = SumSeconds \ 3600
                             Dim Minutes As Integer = ((SumSeconds Mod 3600) \ 60)
@@ -848,7 +848,7 @@ Public Class MSC
     ''' Sets default selections. Each assignment to a DropDownList Text that matches an item fires
     ''' that box's SelectedIndexChanged handler, and most of those handlers start a calculation.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MSC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Clears the designer placeholder until the first conversion names a unit.
         Label18.Text = ""
         DataRateCB.Text = "kbits/sec"
